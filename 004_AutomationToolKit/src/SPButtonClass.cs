@@ -1,0 +1,41 @@
+namespace AutomationToolKit
+{
+    /// <summary>
+    /// COM coclass for the picture button. The GUID must match the registered control, and the
+    /// double-null-terminated source string names the event interface used for handlers.
+    /// </summary>
+    [System.Runtime.InteropServices.ComImport()]
+    [System.Runtime.InteropServices.ComSourceInterfaces("AutomationToolKit.__SPButton\0\0")]
+    [System.Runtime.InteropServices.Guid("AA8FFA5D-8205-446A-98E3-048662415F1D")]
+    [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FControl)]
+    [System.Runtime.InteropServices.ClassInterface(System.Runtime.InteropServices.ClassInterfaceType.None)]
+    public class SPButtonClass : AutomationToolKit._SPButton, AutomationToolKit.SPButton, AutomationToolKit.__SPButton_Event
+    {
+        
+        /// <summary>
+        /// Shares its DispId with set_Font, so the two form one COM property.
+        /// </summary>
+        [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.CompilerServices.SpecialNameAttribute()]
+        [System.Runtime.InteropServices.DispId(1745027074)]
+        [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)]
+        public virtual extern stdole.StdFont get_Font();
+
+        /// <summary>
+        /// The font is passed by In/Out ref as an interface and may be replaced by the control.
+        /// </summary>
+        [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.CompilerServices.SpecialNameAttribute()]
+        [System.Runtime.InteropServices.DispId(1745027074)]
+        public virtual extern void set_Font([System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] [System.Runtime.InteropServices.Out()] ref stdole.StdFont p0);
+        
+        /// <summary>
+        /// A let-style property put that takes the picture by value as an interface. No getter is
+        /// declared here, so the picture cannot be read back through this class.
+        /// </summary>
+        [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.CompilerServices.SpecialNameAttribute()]
+        [System.Runtime.InteropServices.DispId(1745027072)]
+        public virtual extern void let_Picture([System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] stdole.StdPicture p0);
+    }
+}

@@ -1,0 +1,10 @@
+namespace AutomationToolKit
+{
+    using System.Runtime.InteropServices;
+
+    /// <summary>
+    /// Parameterless to match Timer2; hidden from COM, so only managed code subscribes.
+    /// </summary>
+    [ComVisible(false)]
+    public delegate void __ActiveMbus_Timer2EventHandler();
+}

@@ -1,0 +1,10 @@
+namespace AutomationToolKit
+{
+    using System.Runtime.InteropServices;
+
+    /// <summary>
+    /// Matches the parameterless Timer5 event; hidden from COM, for managed subscribers only.
+    /// </summary>
+    [ComVisible(false)]
+    public delegate void __ActiveNTocol_Timer5EventHandler();
+}
