@@ -363,7 +363,7 @@ namespace AxAutomationToolKit
 			}
 			// The control returns its font as an object; the cast to StdFont throws
 			// InvalidCastException if the control hands back another type.
-			stdole.StdFont ret = (stdole.StdFont)ocx.Font;
+			stdole.StdFont ret = (stdole.StdFont)ocx.get_Font();
 			return AxHost.GetFontFromIFont(ret);
 		}
 	

@@ -63,5 +63,7 @@ namespace AutomationToolKit
         void set_Font([Out, In, MarshalAs(UnmanagedType.Interface)] ref StdFont p0);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x6003001d)]
         void Refresh();
+        [DispId(0x68030014)]
+        string Value { get; set; }
     }
 }

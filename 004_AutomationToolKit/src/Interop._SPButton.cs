@@ -22,5 +22,29 @@ namespace AutomationToolKit
         /// </summary>
         [DispId(0x68030000), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), SpecialName]
         void let_Picture([MarshalAs(UnmanagedType.Interface), In] StdPicture p0);
+        [DispId(0x6803000c)]
+        string Text { get; set; }
+        [DispId(0x6803000b)]
+        string ToolTipTextX { get; set; }
+        [DispId(0x6803000a), ComAliasName("stdole.OLE_COLOR")]
+        uint TextColorOn { get; set; }
+        [DispId(0x68030009), ComAliasName("stdole.OLE_COLOR")]
+        uint TextColorOff { get; set; }
+        [DispId(0x68030008), ComAliasName("stdole.OLE_COLOR")]
+        uint BackColor { get; set; }
+        [DispId(0x68030007)]
+        bool Enabled { get; set; }
+        [DispId(0x68030006)]
+        EnumStyle Style { get; set; }
+        [DispId(0x68030005)]
+        EnumBorder2 BorderStyle { get; set; }
+        [DispId(0x68030004)]
+        bool StateOn { get; set; }
+        [DispId(0x68030003)]
+        bool ToggleMode { get; set; }
+        [DispId(0x68030001), ComAliasName("stdole.OLE_COLOR")]
+        uint PanelColor { get; set; }
+        [DispId(0x68030000)]
+        StdPicture Picture { get; set; }
     }
 }

@@ -126,5 +126,74 @@ namespace AutomationToolKit
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispId(1610809411)]
         int CDecToOct([System.Runtime.InteropServices.In()] int NumDec);
+
+        [System.Runtime.InteropServices.DispId(1745027094)]
+        bool CRCOn { get; set; }
+
+        [System.Runtime.InteropServices.DispId(1745027093)]
+        bool Enabled { get; set; }
+
+        [System.Runtime.InteropServices.DispId(1745027092)]
+        short AddressCount { get; }
+
+        [System.Runtime.InteropServices.DispId(1745027091)]
+        short Status { get; }
+
+        [System.Runtime.InteropServices.DispId(1745027090)]
+        string StatusText { get; }
+
+        [System.Runtime.InteropServices.DispId(1745027089)]
+        short SerialPort { get; set; }
+
+        [System.Runtime.InteropServices.DispId(1745027088)]
+        short TimeOut { get; set; }
+
+        [System.Runtime.InteropServices.DispId(1745027087)]
+        short StopBit { get; set; }
+
+        [System.Runtime.InteropServices.DispId(1745027086)]
+        string Parity { get; set; }
+
+        [System.Runtime.InteropServices.DispId(1745027085)]
+        short BaudRate { get; set; }
+
+        [System.Runtime.InteropServices.DispId(1745027084)]
+        short BitDataLength { get; set; }
+
+        [System.Runtime.InteropServices.DispId(1745027083)]
+        bool RTSEnabled { get; set; }
+
+        [System.Runtime.InteropServices.DispId(1745027082)]
+        short OffSetMemory { get; set; }
+
+        [System.Runtime.InteropServices.DispId(1745027081)]
+        short Timer1_Interval { get; set; }
+
+        [System.Runtime.InteropServices.DispId(1745027080)]
+        short Timer2_Interval { get; set; }
+
+        [System.Runtime.InteropServices.DispId(1745027079)]
+        short Timer3_Interval { get; set; }
+
+        [System.Runtime.InteropServices.DispId(1745027078)]
+        short Timer4_Interval { get; set; }
+
+        [System.Runtime.InteropServices.DispId(1745027077)]
+        short Timer5_Interval { get; set; }
+
+        [System.Runtime.InteropServices.DispId(1745027076)]
+        bool Timer1_Enabled { get; set; }
+
+        [System.Runtime.InteropServices.DispId(1745027075)]
+        bool Timer2_Enabled { get; set; }
+
+        [System.Runtime.InteropServices.DispId(1745027074)]
+        bool Timer3_Enabled { get; set; }
+
+        [System.Runtime.InteropServices.DispId(1745027073)]
+        bool Timer4_Enabled { get; set; }
+
+        [System.Runtime.InteropServices.DispId(1745027072)]
+        bool Timer5_Enabled { get; set; }
     }
 }
