@@ -70,12 +70,12 @@ namespace AxAutomationToolKit
 
         protected static Color GetColorFromOleColor(uint oleColor)
         {
-            return ColorTranslator.FromOle(unchecked((int)oleColor));
+            return OleColor.ToColor(oleColor);
         }
 
         protected static uint GetOleColorFromColor(Color color)
         {
-            return unchecked((uint)ColorTranslator.ToOle(color));
+            return OleColor.FromColor(color);
         }
 
         protected static object GetIPictureFromPicture(Image image)
@@ -90,7 +90,7 @@ namespace AxAutomationToolKit
 
         protected static Font GetFontFromIFont(object font)
         {
-            return font == null ? null : ((FontStandIn)font).Font;
+            return font == null ? null : FontStandIn.ToFont((stdole.Font)font);
         }
 
         [AttributeUsage(AttributeTargets.Class)]
@@ -135,14 +135,14 @@ namespace AxAutomationToolKit
         /// </summary>
         public class ConnectionPointCookie
         {
-            private EventSource source;
+            private ConnectionPoint source;
             private readonly object sink;
 
             public ConnectionPointCookie(object source, object sink, Type eventInterface)
             {
                 if (!eventInterface.IsInstanceOfType(sink))
                     throw new InvalidCastException("The sink does not implement " + eventInterface.Name);
-                this.source = (EventSource)source ?? throw new ArgumentNullException(nameof(source));
+                this.source = ((IEventSource)source ?? throw new ArgumentNullException(nameof(source))).ConnectionPoint;
                 this.sink = sink;
                 this.source.Advise(sink);
             }

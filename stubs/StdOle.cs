@@ -1,5 +1,5 @@
-// Stand-ins for stdole's StdPicture and StdFont, the OLE picture and font objects that the button
-// control hands across COM. Here they wrap a System.Drawing Image and Font.
+// Stand-ins for stdole's StdPicture and StdFont, the OLE picture and font objects that the controls
+// hand across COM, and for OLE_COLOR conversion. Here they wrap a System.Drawing Image and Font.
 using System;
 using System.Drawing;
 
@@ -32,6 +32,19 @@ namespace AutomationToolKit.Stubs
         }
     }
 
+    public static class OleColor
+    {
+        public static Color ToColor(uint oleColor)
+        {
+            return ColorTranslator.FromOle(unchecked((int)oleColor));
+        }
+
+        public static uint FromColor(Color color)
+        {
+            return unchecked((uint)ColorTranslator.ToOle(color));
+        }
+    }
+
     public class FontStandIn : stdole.StdFont
     {
         public FontStandIn(Font font)
@@ -40,6 +53,16 @@ namespace AutomationToolKit.Stubs
         }
 
         public Font Font { get; private set; }
+
+        /// <summary>
+        /// The System.Drawing font that an OLE font describes.
+        /// </summary>
+        public static Font ToFont(stdole.Font font)
+        {
+            FontStyle style = (font.Bold ? FontStyle.Bold : 0) | (font.Italic ? FontStyle.Italic : 0)
+                | (font.Underline ? FontStyle.Underline : 0) | (font.Strikethrough ? FontStyle.Strikeout : 0);
+            return new Font(font.Name, (float)font.Size, style, GraphicsUnit.Point, (byte)font.Charset);
+        }
 
         public event stdole.FontEvents_FontChangedEventHandler FontChanged;
 
