@@ -62,4 +62,28 @@ namespace AutomationToolKit.Stubs
             return double.TryParse(text, NumberStyles.Float, CultureInfo.CurrentCulture, out number);
         }
     }
+
+    /// <summary>
+    /// Base of the stand-ins that show a number: Value holds the text as set, and Shown the last
+    /// number that Value held, which the drawing shows.
+    /// </summary>
+    public class NumberDisplay : EventSource
+    {
+        private string value = "0";
+
+        public double Shown { get; private set; }
+
+        public string Value
+        {
+            get { return value; }
+            set
+            {
+                this.value = value;
+                double number;
+                if (TryNumber(value, out number))
+                    Shown = number;
+                Invalidate();
+            }
+        }
+    }
 }

@@ -11,29 +11,9 @@ using System.Windows.Forms;
 namespace AutomationToolKit.Stubs
 {
     [Guid("B27B0C80-DF1A-4304-A40B-41B05DD3396C")]
-    public class GaugeXStandIn : EventSource, _GaugeX
+    public class GaugeXStandIn : NumberDisplay, _GaugeX
     {
         private Color fillBackColor = Color.White, fillForeColor = Color.SteelBlue, fillMinAlertColor = Color.Gold, fillMaxAlertColor = Color.Red, textColor = Color.Black;
-        private string value = "0";
-
-        /// <summary>
-        /// The number the bar shows.
-        /// </summary>
-        public double Shown { get; private set; }
-
-        public string Value
-        {
-            get { return value; }
-            set
-            {
-                this.value = value;
-                double number;
-                if (TryNumber(value, out number))
-                    Shown = number;
-                Invalidate();
-            }
-        }
-
         uint _GaugeX.get_BackColor() { return OleColor.FromColor(BackColor); }
         void _GaugeX.set_BackColor(ref uint p0) { BackColor = OleColor.ToColor(p0); }
         uint _GaugeX.get_FillBackColor() { return OleColor.FromColor(fillBackColor); }

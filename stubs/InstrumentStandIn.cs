@@ -11,28 +11,8 @@ using System.Windows.Forms;
 namespace AutomationToolKit.Stubs
 {
     [Guid("3D1B4DA4-9FAA-4158-9ED9-0A63FB8A44D8")]
-    public class InstrumentStandIn : EventSource, _Instrument
+    public class InstrumentStandIn : NumberDisplay, _Instrument
     {
-        private string value = "0";
-
-        /// <summary>
-        /// The number the needle shows.
-        /// </summary>
-        public double Shown { get; private set; }
-
-        public string Value
-        {
-            get { return value; }
-            set
-            {
-                this.value = value;
-                double number;
-                if (TryNumber(value, out number))
-                    Shown = number;
-                Invalidate();
-            }
-        }
-
         /// <summary>
         /// The scale runs clockwise over 270 degrees, from 0 at bottom left to 100 at bottom right.
         /// </summary>

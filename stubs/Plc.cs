@@ -28,13 +28,10 @@ namespace AutomationToolKit.Stubs
         /// </summary>
         public static Plc OnPort(short port)
         {
-            lock (typeof(Plc))
-            {
-                if (ports == null)
-                    ports = Load(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PlcMemory.txt"));
-                Plc plc;
-                return ports.TryGetValue(port, out plc) ? plc : null;
-            }
+            if (ports == null)
+                ports = Load(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PlcMemory.txt"));
+            Plc plc;
+            return ports.TryGetValue(port, out plc) ? plc : null;
         }
 
         private static Dictionary<short, Plc> Load(string path)

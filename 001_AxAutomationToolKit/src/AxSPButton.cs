@@ -361,8 +361,8 @@ namespace AxAutomationToolKit
 			{ 
 				throw new AxHost.InvalidActiveXStateException("get_Font", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			// The control returns its font as an object; the cast to StdFont throws
-			// InvalidCastException if the control hands back another type.
+			// The control returns its font as an OLE StdFont, which GetFontFromIFont turns into a
+			// managed Font.
 			stdole.StdFont ret = (stdole.StdFont)ocx.get_Font();
 			return AxHost.GetFontFromIFont(ret);
 		}

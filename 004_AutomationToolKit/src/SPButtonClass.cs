@@ -30,8 +30,8 @@ namespace AutomationToolKit
         public virtual extern void set_Font([System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] [System.Runtime.InteropServices.Out()] ref stdole.StdFont p0);
         
         /// <summary>
-        /// A let-style property put that takes the picture by value as an interface. No getter is
-        /// declared here, so the picture cannot be read back through this class.
+        /// A let-style property put that takes the picture by value as an interface; the Picture
+        /// property reads it back.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.CompilerServices.SpecialNameAttribute()]
