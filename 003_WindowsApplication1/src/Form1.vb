@@ -28,9 +28,9 @@ Public Class Form1
         AxInstrument3.Value = CStr(i)
         AxTrendX1.PrintSamples(CStr(i), Nothing, Nothing, Nothing, Nothing, Nothing)
         i = i + dif
-        ' The direction flips only after i passes 100, so 100.25 is shown before the fall; 0.25
-        ' steps are exact in a Double, so the fall lands on 0 exactly.
-        If i > 100 Then dif = -0.25
+        ' The direction flips once i reaches 100, so 100 is the top shown; 0.25 steps are exact
+        ' in a Double, so the rise lands on 100 and the fall on 0 exactly.
+        If i >= 100 Then dif = -0.25
         ' dif starts at 0, so the first tick shows 0 and only this check starts the rise.
         If i <= 0 Then dif = 0.25
     End Sub

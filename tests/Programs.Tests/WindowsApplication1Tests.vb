@@ -54,6 +54,18 @@ Public Class WindowsApplication1Tests
     End Sub
 
     <Fact>
+    Public Sub TheSweepTurnsBackAtOneHundred()
+        Click(form.AxSPButton2)
+        Dim shown As New List(Of Double)
+        For tick = 1 To 820
+            CType(form.AxActiveMbus1.GetOcx(), ActiveMbusStandIn).ConnectionPoint.Raise(Of AutomationToolKit.__ActiveMbus)(Sub(s) s.Timer1())
+            shown.Add(CDbl(form.AxLCDPanel1.Value))
+        Next
+        Assert.Equal(100.0, shown.Max())
+        Assert.Equal(0.0, shown.Skip(shown.IndexOf(100.0)).Min())
+    End Sub
+
+    <Fact>
     Public Sub StopPutsOutBothLedsAndStopsRecording()
         Click(form.AxSPButton2)
         Assert.True(PumpUntil(Function() Samples(form.AxTrendX1).Length >= 2))
