@@ -411,6 +411,35 @@ namespace AutomationToolKit
         }
 
         /// <summary>
+        /// Unadvises every sink still connected and releases the connection point. Dispose runs
+        /// this; the collector runs it for a provider that was never disposed.
+        /// </summary>
+        ~__ActiveMbus_EventProvider()
+        {
+            Monitor.Enter(this);
+            try
+            {
+                if (this.m_ConnectionPoint != null)
+                {
+                    foreach (__ActiveMbus_SinkHelper helper in this.m_aEventSinkHelpers)
+                    {
+                        this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
+                    }
+                    Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                    this.m_ConnectionPoint = null;
+                    this.m_aEventSinkHelpers = null;
+                }
+            }
+            catch (Exception)
+            {
+            }
+            finally
+            {
+                Monitor.Exit(this);
+            }
+        }
+
+        /// <summary>
         /// Reflection Invoke dispatches virtually, so this runs the most-derived Finalize of this
         /// instance. SuppressFinalize afterwards stops the garbage collector from running it again.
         /// </summary>
@@ -518,6 +547,35 @@ namespace AutomationToolKit
         public __ActiveMail_EventProvider(object RCWofSourceInterface)
         {
             this.m_ConnectionPointContainer = (IConnectionPointContainer)RCWofSourceInterface;
+        }
+
+        /// <summary>
+        /// Unadvises every sink still connected and releases the connection point. Dispose runs
+        /// this; the collector runs it for a provider that was never disposed.
+        /// </summary>
+        ~__ActiveMail_EventProvider()
+        {
+            Monitor.Enter(this);
+            try
+            {
+                if (this.m_ConnectionPoint != null)
+                {
+                    foreach (__ActiveMail_SinkHelper helper in this.m_aEventSinkHelpers)
+                    {
+                        this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
+                    }
+                    Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                    this.m_ConnectionPoint = null;
+                    this.m_aEventSinkHelpers = null;
+                }
+            }
+            catch (Exception)
+            {
+            }
+            finally
+            {
+                Monitor.Exit(this);
+            }
         }
 
         /// <summary>
@@ -905,6 +963,35 @@ namespace AutomationToolKit
         }
 
         /// <summary>
+        /// Unadvises every sink still connected and releases the connection point. Dispose runs
+        /// this; the collector runs it for a provider that was never disposed.
+        /// </summary>
+        ~__ActiveNTocol_EventProvider()
+        {
+            Monitor.Enter(this);
+            try
+            {
+                if (this.m_ConnectionPoint != null)
+                {
+                    foreach (__ActiveNTocol_SinkHelper helper in this.m_aEventSinkHelpers)
+                    {
+                        this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
+                    }
+                    Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                    this.m_ConnectionPoint = null;
+                    this.m_aEventSinkHelpers = null;
+                }
+            }
+            catch (Exception)
+            {
+            }
+            finally
+            {
+                Monitor.Exit(this);
+            }
+        }
+
+        /// <summary>
         /// Runs this instance's most-derived Finalize through virtual dispatch, then stops the
         /// collector from repeating it.
         /// </summary>
@@ -1081,6 +1168,35 @@ namespace AutomationToolKit
         public __Instrument_EventProvider(object RCWofSourceInterface)
         {
             this.m_ConnectionPointContainer = (IConnectionPointContainer)RCWofSourceInterface;
+        }
+
+        /// <summary>
+        /// Unadvises every sink still connected and releases the connection point. Dispose runs
+        /// this; the collector runs it for a provider that was never disposed.
+        /// </summary>
+        ~__Instrument_EventProvider()
+        {
+            Monitor.Enter(this);
+            try
+            {
+                if (this.m_ConnectionPoint != null)
+                {
+                    foreach (__Instrument_SinkHelper helper in this.m_aEventSinkHelpers)
+                    {
+                        this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
+                    }
+                    Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                    this.m_ConnectionPoint = null;
+                    this.m_aEventSinkHelpers = null;
+                }
+            }
+            catch (Exception)
+            {
+            }
+            finally
+            {
+                Monitor.Exit(this);
+            }
         }
 
         /// <summary>

@@ -36,6 +36,36 @@ namespace AutomationToolKit
 			GC.SuppressFinalize(this);
 		}
 
+		/// <summary>
+		/// Unadvises every sink still connected and releases the connection point. Dispose runs
+		/// this; the collector runs it for a provider that was never disposed.
+		/// </summary>
+		~__SPButton_EventProvider()
+		{
+			Monitor.Enter(this);
+
+			try
+			{
+				if (null != m_ConnectionPoint)
+				{
+					foreach (__SPButton_SinkHelper aSink in m_aEventSinkHelpers)
+						m_ConnectionPoint.Unadvise(aSink.m_dwCookie);
+
+					Marshal.ReleaseComObject(m_ConnectionPoint);
+
+					m_ConnectionPoint = null;
+					m_aEventSinkHelpers = null;
+				}
+			}
+			catch (Exception)
+			{
+			}
+			finally
+			{
+				Monitor.Exit(this);
+			}
+		}
+
 		#endregion
 
 		#region Member Variables
@@ -172,6 +202,36 @@ namespace AutomationToolKit
 		{
 			typeof(object).GetMethod("Finalize", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this, null);
 			GC.SuppressFinalize(this);
+		}
+
+		/// <summary>
+		/// Unadvises every sink still connected and releases the connection point. Dispose runs
+		/// this; the collector runs it for a provider that was never disposed.
+		/// </summary>
+		~__LCDPanel_EventProvider()
+		{
+			Monitor.Enter(this);
+
+			try
+			{
+				if (null != m_ConnectionPoint)
+				{
+					foreach (__LCDPanel_SinkHelper aSink in m_aEventSinkHelpers)
+						m_ConnectionPoint.Unadvise(aSink.m_dwCookie);
+
+					Marshal.ReleaseComObject(m_ConnectionPoint);
+
+					m_ConnectionPoint = null;
+					m_aEventSinkHelpers = null;
+				}
+			}
+			catch (Exception)
+			{
+			}
+			finally
+			{
+				Monitor.Exit(this);
+			}
 		}
 
 		#endregion
@@ -354,6 +414,36 @@ namespace AutomationToolKit
 			GC.SuppressFinalize(this);
 		}
 
+		/// <summary>
+		/// Unadvises every sink still connected and releases the connection point. Dispose runs
+		/// this; the collector runs it for a provider that was never disposed.
+		/// </summary>
+		~__GaugeX_EventProvider()
+		{
+			Monitor.Enter(this);
+
+			try
+			{
+				if (null != m_ConnectionPoint)
+				{
+					foreach (__GaugeX_SinkHelper aSink in m_aEventSinkHelpers)
+						m_ConnectionPoint.Unadvise(aSink.m_dwCookie);
+
+					Marshal.ReleaseComObject(m_ConnectionPoint);
+
+					m_ConnectionPoint = null;
+					m_aEventSinkHelpers = null;
+				}
+			}
+			catch (Exception)
+			{
+			}
+			finally
+			{
+				Monitor.Exit(this);
+			}
+		}
+
 		#endregion
 
 		#region Member Variables
@@ -527,6 +617,36 @@ namespace AutomationToolKit
 		{
 			typeof(object).GetMethod("Finalize", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this, null);
 			GC.SuppressFinalize(this);
+		}
+
+		/// <summary>
+		/// Unadvises every sink still connected and releases the connection point. Dispose runs
+		/// this; the collector runs it for a provider that was never disposed.
+		/// </summary>
+		~__TrendX_EventProvider()
+		{
+			Monitor.Enter(this);
+
+			try
+			{
+				if (null != m_ConnectionPoint)
+				{
+					foreach (__TrendX_SinkHelper aSink in m_aEventSinkHelpers)
+						m_ConnectionPoint.Unadvise(aSink.m_dwCookie);
+
+					Marshal.ReleaseComObject(m_ConnectionPoint);
+
+					m_ConnectionPoint = null;
+					m_aEventSinkHelpers = null;
+				}
+			}
+			catch (Exception)
+			{
+			}
+			finally
+			{
+				Monitor.Exit(this);
+			}
 		}
 
 		#endregion

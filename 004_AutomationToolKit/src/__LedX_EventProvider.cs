@@ -110,6 +110,33 @@ namespace AutomationToolKit
             typeof(object).GetMethod("Finalize", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(this, null);
             System.GC.SuppressFinalize(this);
         }
+
+        ///<summary>
+        ///Unadvises every sink still connected and releases the connection point. Dispose runs
+        ///this; the collector runs it for a provider that was never disposed.
+        ///</summary>
+        ~__LedX_EventProvider()
+        {
+            Monitor.Enter(this);
+            try
+            {
+                if (this.m_ConnectionPoint != null)
+                {
+                    foreach (__LedX_SinkHelper eventSinkHelper in this.m_aEventSinkHelpers)
+                        this.m_ConnectionPoint.Unadvise(eventSinkHelper.m_dwCookie);
+                    Marshal.ReleaseComObject((object)this.m_ConnectionPoint);
+                    this.m_ConnectionPoint = null;
+                    this.m_aEventSinkHelpers = null;
+                }
+            }
+            catch (Exception)
+            {
+            }
+            finally
+            {
+                Monitor.Exit(this);
+            }
+        }
         
     }
 }

@@ -1,6 +1,9 @@
 using System;
+using System.Collections.Generic;
 using System.Diagnostics;
+using System.Runtime.InteropServices.ComTypes;
 using System.Windows.Forms;
+using AutomationToolKit;
 using Xunit;
 
 namespace AxAutomationToolKit.Tests
@@ -156,6 +159,36 @@ namespace AxAutomationToolKit.Tests
             mbus.Timer2_Enabled = false;
             Assert.True(ticks >= 3);
             Assert.Same(mbus, sender);
+        }
+    
+        [Fact]
+        public void DisposingTheEventProviderUnadvisesEverySink()
+        {
+            var point = new ConnectionPointFake();
+            Type type = typeof(ActiveMbusClass).Assembly.GetType("AutomationToolKit.__ActiveMbus_EventProvider");
+            var provider = (__ActiveMbus_Event)Activator.CreateInstance(type, point);
+            provider.add_Timer1(() => { });
+            provider.add_Timer3(() => { });
+            Assert.Equal(2, point.Advised.Count);
+
+            ((IDisposable)provider).Dispose();
+            Assert.Empty(point.Advised);
+        }
+
+        /// <summary>
+        /// A control's connection point, as the COM event provider finds it on the control.
+        /// </summary>
+        private class ConnectionPointFake : IConnectionPointContainer, IConnectionPoint
+        {
+            public readonly List<int> Advised = new List<int>();
+
+            public void FindConnectionPoint(ref Guid riid, out IConnectionPoint ppCP) { ppCP = this; }
+            public void Advise(object pUnkSink, out int pdwCookie) { pdwCookie = Advised.Count + 1; Advised.Add(pdwCookie); }
+            public void Unadvise(int dwCookie) { Advised.Remove(dwCookie); }
+            public void EnumConnectionPoints(out IEnumConnectionPoints ppEnum) { throw new NotSupportedException(); }
+            public void GetConnectionInterface(out Guid pIID) { throw new NotSupportedException(); }
+            public void GetConnectionPointContainer(out IConnectionPointContainer ppCPC) { ppCPC = this; }
+            public void EnumConnections(out IEnumConnections ppEnum) { throw new NotSupportedException(); }
         }
     }
 }
