@@ -1,45 +1,5 @@
 namespace AutomationToolKit {
     /// <summary>
-    /// Event sink for the LED control's source interface: COM calls Click on this object, and it
-    /// forwards the call to the one managed delegate stored here.
-    /// </summary>
-    [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden), System.Runtime.InteropServices.ClassInterface(System.Runtime.InteropServices.ClassInterfaceType.None)]
-    public sealed class __LedX_SinkHelper : AutomationToolKit.__LedX {
-        /// <summary>
-        /// Holds the single handler forwarded to on Click. Null means no subscriber, and a click is
-        /// then silently dropped.
-        /// </summary>
-        public AutomationToolKit.__LedX_ClickEventHandler m_ClickDelegate;
-        
-        /// <summary>
-        /// Connection-point cookie for this sink's advise. It must be kept so the same connection
-        /// can be unadvised later. Zero means not connected.
-        /// </summary>
-        public int m_dwCookie;
-        
-        /// <summary>
-        /// Called from the COM side whenever the control raises Click. It must not throw when
-        /// nothing is subscribed, hence the null check.
-        /// </summary>
-        public void Click() {
-            // The delegate is read twice, once for the check and once for the call. A handler
-            // cleared from another thread in between would leave a null to invoke.
-            if (m_ClickDelegate != null) {
-                m_ClickDelegate();
-            }
-        }
-        
-        /// <summary>
-        /// Internal so only code in this assembly can create sinks. Both fields start cleared until
-        /// an advise succeeds and a handler is attached.
-        /// </summary>
-        internal __LedX_SinkHelper() {
-            m_dwCookie = 0;
-            m_ClickDelegate = null;
-        }
-    }
-    
-    /// <summary>
     /// COM-imported mail control. Every member is implemented by the registered COM class and
     /// dispatched through the listed DispIds, so the ids must match the type library exactly.
     /// </summary>
@@ -334,74 +294,6 @@ namespace AutomationToolKit {
         public virtual extern void add_Timer5(AutomationToolKit.__ActiveNTocol_Timer5EventHandler value);
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern void remove_Timer5(AutomationToolKit.__ActiveNTocol_Timer5EventHandler value);
-    }
-    
-    /// <summary>
-    /// The GUID ties this enum to the type library, and the numeric values are what cross COM, so
-    /// neither may change.
-    /// </summary>
-    [System.Runtime.InteropServices.Guid("F1741FEE-746D-4118-88A2-CED064EF1FD6")]
-    public enum EnumScaleMode {
-        
-        None = 0,
-        
-        Left = 1,
-        
-        Right = 2,
-        
-        Both = 3,
-    }
-    
-    /// <summary>
-    /// As with the other enums here, the numbers are the values exchanged with the controls and
-    /// must stay stable.
-    /// </summary>
-    [System.Runtime.InteropServices.Guid("E761F52B-6E17-49D4-A5C3-395635EAB020")]
-    public enum EnumShowMode {
-        
-        Vertical = 0,
-        
-        Horizontal = 1,
-    }
-    
-    /// <summary>
-    /// This enum is for LED shapes. EnumStyle2 is the separate one for button shapes.
-    /// </summary>
-    [System.Runtime.InteropServices.Guid("B548A264-A087-4210-81B3-9F281F399607")]
-    public enum EnumStyle {
-        
-        RectangleLed = 0,
-        
-        CircleLed = 1,
-    }
-    
-    [System.Runtime.InteropServices.Guid("F1AC2397-194B-4FFF-BE6C-5E592DB2F275")]
-    public enum EnumStyle2 {
-        
-        RectangleButton = 0,
-        
-        CircleButton = 1,
-    }
-    
-    /// <summary>
-    /// A 3D border style enum. EnumBorder2 offers only none or a single fixed line.
-    /// </summary>
-    [System.Runtime.InteropServices.Guid("80B1F377-64C9-45F2-91E0-61FE8D30C994")]
-    public enum EnumBorder {
-        
-        None = 0,
-        
-        Up_3D = 1,
-        
-        Down_3D = 2,
-    }
-    
-    [System.Runtime.InteropServices.Guid("1B308252-CC24-4DB9-B8AC-CB05555E4221")]
-    public enum EnumBorder2 {
-        
-        None = 0,
-        
-        Fixed_Single = 1,
     }
     
     /// <summary>
