@@ -1,8 +1,6 @@
 using System;
 using System.Runtime.InteropServices;
-using System.Windows.Forms;
 using AutomationToolKit;
-using AxAutomationToolKit;
 
 namespace AxAutomationToolKit
 {
@@ -50,26 +48,6 @@ namespace AxAutomationToolKit
         {
             EventArgs e = new EventArgs();
             parent.RaiseOnTimer5(parent, e);
-        }
-    }
-
-    /// <summary>
-    /// Same pattern, for the button's single Click call.
-    /// </summary>
-    [ClassInterface(ClassInterfaceType.None)]
-    public class AxSPButtonEventMulticaster : __SPButton
-    {
-        private AxSPButton parent;
-
-        public AxSPButtonEventMulticaster(AxSPButton parent)
-        {
-            this.parent = parent;
-        }
-
-        public virtual void Click()
-        {
-            EventArgs e = new EventArgs();
-            parent.RaiseOnClickEvent(parent, e);
         }
     }
 }
