@@ -81,11 +81,11 @@ namespace AutomationToolKit
 		private void Init()
 		{
 			IConnectionPoint aPoint = null;
-			Guid tmp = new Guid(new byte[] { 206, 159, 0, 249, 196, 40, 43, 72, 153, 151, 184, 126, 11, 236, 96, 15 });
+			Guid riid = new Guid(new byte[] { 206, 159, 0, 249, 196, 40, 43, 72, 153, 151, 184, 126, 11, 236, 96, 15 });
 			// The container is asked for the connection point whose interface ID is built from the
 			// 16 bytes above. Each provider class uses its own byte list.
-			m_ConnectionPointContainer.FindConnectionPoint(ref tmp, out aPoint);
-			m_ConnectionPoint = (IConnectionPoint) aPoint;
+			m_ConnectionPointContainer.FindConnectionPoint(ref riid, out aPoint);
+			m_ConnectionPoint = aPoint;
 			// Init runs only while m_ConnectionPoint is null, and the list is null then too, so
 			// replacing it here drops no sinks.
 			m_aEventSinkHelpers = new ArrayList();
@@ -249,9 +249,9 @@ namespace AutomationToolKit
 		private void Init()
 		{
 			IConnectionPoint aPoint = null;
-			Guid tmp = new Guid(new byte[] { 75, 105, 100, 160, 167, 189, 250, 75, 183, 218, 123, 123, 64, 76, 66, 21 });
-			m_ConnectionPointContainer.FindConnectionPoint(ref tmp, out aPoint);
-			m_ConnectionPoint = (IConnectionPoint) aPoint;
+			Guid riid = new Guid(new byte[] { 75, 105, 100, 160, 167, 189, 250, 75, 183, 218, 123, 123, 64, 76, 66, 21 });
+			m_ConnectionPointContainer.FindConnectionPoint(ref riid, out aPoint);
+			m_ConnectionPoint = aPoint;
 			m_aEventSinkHelpers = new ArrayList();
 		}
 
@@ -459,9 +459,9 @@ namespace AutomationToolKit
 		private void Init()
 		{
 			IConnectionPoint aPoint = null;
-			Guid tmp = new Guid(new byte[] { 241, 188, 23, 13, 84, 162, 144, 64, 147, 228, 44, 28, 174, 246, 22, 135 });
-			m_ConnectionPointContainer.FindConnectionPoint(ref tmp, out aPoint);
-			m_ConnectionPoint = (IConnectionPoint) aPoint;
+			Guid riid = new Guid(new byte[] { 241, 188, 23, 13, 84, 162, 144, 64, 147, 228, 44, 28, 174, 246, 22, 135 });
+			m_ConnectionPointContainer.FindConnectionPoint(ref riid, out aPoint);
+			m_ConnectionPoint = aPoint;
 			m_aEventSinkHelpers = new ArrayList();
 		}
 
@@ -664,9 +664,9 @@ namespace AutomationToolKit
 		private void Init()
 		{
 			IConnectionPoint aPoint = null;
-			Guid tmp = new Guid(new byte[] { 194, 208, 255, 103, 53, 167, 192, 75, 187, 156, 222, 17, 0, 104, 113, 38 });
-			m_ConnectionPointContainer.FindConnectionPoint(ref tmp, out aPoint);
-			m_ConnectionPoint = (IConnectionPoint) aPoint;
+			Guid riid = new Guid(new byte[] { 194, 208, 255, 103, 53, 167, 192, 75, 187, 156, 222, 17, 0, 104, 113, 38 });
+			m_ConnectionPointContainer.FindConnectionPoint(ref riid, out aPoint);
+			m_ConnectionPoint = aPoint;
 			m_aEventSinkHelpers = new ArrayList();
 		}
 
@@ -902,9 +902,9 @@ namespace AutomationToolKit
 		private void Init()
 		{
 			IConnectionPoint aPoint = null;
-			Guid tmp = new Guid(new byte[] { 130, 230, 135, 100, 118, 149, 110, 73, 185, 152, 176, 149, 125, 105, 133, 135 });
-			m_ConnectionPointContainer.FindConnectionPoint(ref tmp, out aPoint);
-			m_ConnectionPoint = (IConnectionPoint) aPoint;
+			Guid riid = new Guid(new byte[] { 130, 230, 135, 100, 118, 149, 110, 73, 185, 152, 176, 149, 125, 105, 133, 135 });
+			m_ConnectionPointContainer.FindConnectionPoint(ref riid, out aPoint);
+			m_ConnectionPoint = aPoint;
 			m_aEventSinkHelpers = new ArrayList();
 		}
 

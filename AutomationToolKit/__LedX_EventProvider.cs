@@ -22,7 +22,7 @@ namespace AutomationToolKit
             Guid refTypeGuid = new Guid(new byte[] {204, 236, 136, 69, 71, 196, 227, 79, 144, 150, 173, 32, 231, 7, 169, 154});
 
             this.m_ConnectionPointContainer.FindConnectionPoint(ref refTypeGuid, out pCP);
-            this.m_ConnectionPoint = pCP as System.Runtime.InteropServices.ComTypes.IConnectionPoint;
+            this.m_ConnectionPoint = pCP;
             this.m_aEventSinkHelpers = new ArrayList();
         }  
      
@@ -42,11 +42,11 @@ namespace AutomationToolKit
                 eventSinkHelper = new __LedX_SinkHelper();
                 // Each add gets its own sink and advise, so a handler added twice is connected
                 // twice and needs two removals.
-                this.m_ConnectionPoint.Advise((object)eventSinkHelper, out cookie);
+                this.m_ConnectionPoint.Advise(eventSinkHelper, out cookie);
                 // The cookie is kept so that remove_Click can pass it to Unadvise.
                 eventSinkHelper.m_dwCookie = cookie;
                 eventSinkHelper.m_ClickDelegate = eventHandler;
-                this.m_aEventSinkHelpers.Add((object)eventSinkHelper);                                
+                this.m_aEventSinkHelpers.Add(eventSinkHelper);                                
             }
             finally
             {
@@ -68,7 +68,7 @@ namespace AutomationToolKit
                         __LedX_SinkHelper eventSinkHelper = (__LedX_SinkHelper)this.m_aEventSinkHelpers[i];
 
                         // Only the first sink whose delegate equals the handler is removed.
-                        if ( eventSinkHelper.m_ClickDelegate != null && eventSinkHelper.m_ClickDelegate.Equals((object)eventHandler))
+                        if ( eventSinkHelper.m_ClickDelegate != null && eventSinkHelper.m_ClickDelegate.Equals(eventHandler))
                         {
                             this.m_aEventSinkHelpers.RemoveAt(i);
                             this.m_ConnectionPoint.Unadvise(eventSinkHelper.m_dwCookie);                        
@@ -76,7 +76,7 @@ namespace AutomationToolKit
                             // last one.
                             if ( eventHelperCount <= 1)
                             {
-                                Marshal.ReleaseComObject((object)this.m_ConnectionPoint);
+                                Marshal.ReleaseComObject(this.m_ConnectionPoint);
                                 this.m_ConnectionPoint = null;
                                 this.m_aEventSinkHelpers = null;
                             }
@@ -124,7 +124,7 @@ namespace AutomationToolKit
                 {
                     foreach (__LedX_SinkHelper eventSinkHelper in this.m_aEventSinkHelpers)
                         this.m_ConnectionPoint.Unadvise(eventSinkHelper.m_dwCookie);
-                    Marshal.ReleaseComObject((object)this.m_ConnectionPoint);
+                    Marshal.ReleaseComObject(this.m_ConnectionPoint);
                     this.m_ConnectionPoint = null;
                     this.m_aEventSinkHelpers = null;
                 }

@@ -53,8 +53,7 @@ namespace AxAutomationToolKit
             {
                 throw new AxHost.InvalidActiveXStateException("CBinToDec", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int num = this.ocx.CBinToDec(numBin);
-            return num;
+            return this.ocx.CBinToDec(numBin);
         }
 
         /// <summary>
@@ -67,8 +66,7 @@ namespace AxAutomationToolKit
             {
                 throw new AxHost.InvalidActiveXStateException("CArrayToString", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string str = this.ocx.CArrayToString(ref strArray);
-            return str;
+            return this.ocx.CArrayToString(ref strArray);
         }
 
         public virtual string CDecToBin(int numDec)
@@ -77,8 +75,7 @@ namespace AxAutomationToolKit
             {
                 throw new AxHost.InvalidActiveXStateException("CDecToBin", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string str = this.ocx.CDecToBin(numDec);
-            return str;
+            return this.ocx.CDecToBin(numDec);
         }
 
         public virtual int CDecToOct(int numDec)
@@ -87,8 +84,7 @@ namespace AxAutomationToolKit
             {
                 throw new AxHost.InvalidActiveXStateException("CDecToOct", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int num = this.ocx.CDecToOct(numDec);
-            return num;
+            return this.ocx.CDecToOct(numDec);
         }
 
         /// <summary>
@@ -101,8 +97,7 @@ namespace AxAutomationToolKit
             {
                 throw new AxHost.InvalidActiveXStateException("CDecToHex", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string str = this.ocx.CDecToHex(numDec);
-            return str;
+            return this.ocx.CDecToHex(numDec);
         }
 
         public virtual int CHexToDec(string numHex)
@@ -111,8 +106,7 @@ namespace AxAutomationToolKit
             {
                 throw new AxHost.InvalidActiveXStateException("CHexToDec", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int num = this.ocx.CHexToDec(numHex);
-            return num;
+            return this.ocx.CHexToDec(numHex);
         }
 
         /// <summary>
@@ -133,8 +127,7 @@ namespace AxAutomationToolKit
             {
                 throw new AxHost.InvalidActiveXStateException("COctToDec", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int num = this.ocx.COctToDec(numOct);
-            return num;
+            return this.ocx.COctToDec(numOct);
         }
 
         public virtual void ClosePort()
@@ -199,8 +192,7 @@ namespace AxAutomationToolKit
             {
                 throw new AxHost.InvalidActiveXStateException("IsValidPort", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool flag = this.ocx.IsValidPort(ref numPortToCheck);
-            return flag;
+            return this.ocx.IsValidPort(ref numPortToCheck);
         }
 
         public virtual void OpenPort()
@@ -222,8 +214,7 @@ namespace AxAutomationToolKit
             {
                 throw new AxHost.InvalidActiveXStateException("ReadIOWord", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            object obj2 = this.ocx.ReadIOWord(ref stationNumber, ref dataType, ref startAddress, ref endAddress);
-            return obj2;
+            return this.ocx.ReadIOWord(ref stationNumber, ref dataType, ref startAddress, ref endAddress);
         }
 
         public virtual string ReadData(ref short stationNumber, ref int startAddress)
@@ -235,10 +226,8 @@ namespace AxAutomationToolKit
             // The COM method takes a third argument that this overload does not expose, so the
             // call goes through reflection with a boxed 0 standing in for it. MethodInfo.Invoke
             // writes any by-ref results back into the args array, not into the caller's variables.
-            object[] objArray1 = new object[] { stationNumber, startAddress, 0 };
-            object[] args = objArray1;
-            Type type = typeof(_ActiveMbus);
-            MethodInfo method = type.GetMethod("ReadData");
+            object[] args = new object[] { stationNumber, startAddress, 0 };
+            MethodInfo method = typeof(_ActiveMbus).GetMethod("ReadData");
             string str = (string)method.Invoke(this.ocx, args);
             // Copy the by-ref values back from the array so the caller's stationNumber and
             // startAddress see any change the control made. The 0 passed as the third argument is
@@ -256,8 +245,7 @@ namespace AxAutomationToolKit
             }
             // This three-argument form binds directly to the interface, so the control updates the
             // ref parameters in place with no copy-back step.
-            string str1 = this.ocx.ReadData(ref stationNumber, ref startAddress, ref endAddress);
-            return str1;
+            return this.ocx.ReadData(ref stationNumber, ref startAddress, ref endAddress);
         }
 
         public virtual string ReadIRegisters(ref short stationNumber, ref int startAddress)
@@ -269,10 +257,8 @@ namespace AxAutomationToolKit
             // This uses the same reflection pattern as the two-argument ReadData: the third
             // argument is a boxed 0, and only the first two by-ref slots are copied back to the
             // caller.
-            object[] objArray1 = new object[] { stationNumber, startAddress, 0 };
-            object[] args = objArray1;
-            Type type = typeof(_ActiveMbus);
-            MethodInfo method = type.GetMethod("ReadIRegisters");
+            object[] args = new object[] { stationNumber, startAddress, 0 };
+            MethodInfo method = typeof(_ActiveMbus).GetMethod("ReadIRegisters");
             string str = (string)method.Invoke(this.ocx, args);
             // The casts must match the boxed types placed in the array (short, then int), or the
             // unboxing throws InvalidCastException.
@@ -287,8 +273,7 @@ namespace AxAutomationToolKit
             {
                 throw new AxHost.InvalidActiveXStateException("ReadIRegisters", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string str1 = this.ocx.ReadIRegisters(ref stationNumber, ref startAddress, ref endAddress);
-            return str1;
+            return this.ocx.ReadIRegisters(ref stationNumber, ref startAddress, ref endAddress);
         }
 
         /// <summary>
@@ -326,8 +311,7 @@ namespace AxAutomationToolKit
             {
                 throw new AxHost.InvalidActiveXStateException("WriteData", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            object obj2 = this.ocx.WriteData(ref stationNumber, ref startAddress, ref endAddress, ref stringDecValue);
-            return obj2;
+            return this.ocx.WriteData(ref stationNumber, ref startAddress, ref endAddress, ref stringDecValue);
         }
 
         /// <summary>
@@ -339,8 +323,7 @@ namespace AxAutomationToolKit
             {
                 throw new AxHost.InvalidActiveXStateException("SlaveInfo", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string str = this.ocx.SlaveInfo(ref stationNumber);
-            return str;
+            return this.ocx.SlaveInfo(ref stationNumber);
         }
 
         /// <summary>

@@ -339,7 +339,7 @@ namespace AxAutomationToolKit
 				}
 				// Converts the control's IPicture into a managed Image; the setter does the
 				// reverse and casts the result to StdPicture for the control.
-				return (System.Drawing.Image)AxHost.GetPictureFromIPicture(ocx.Picture);
+				return AxHost.GetPictureFromIPicture(ocx.Picture);
 			}
 			set
 			{
@@ -363,14 +363,13 @@ namespace AxAutomationToolKit
 			}
 			// The control returns its font as an OLE StdFont, which GetFontFromIFont turns into a
 			// managed Font.
-			stdole.StdFont ret = (stdole.StdFont)ocx.get_Font();
-			return AxHost.GetFontFromIFont(ret);
+			return AxHost.GetFontFromIFont(ocx.get_Font());
 		}
 	
 		/// <summary>
 		///  Click Event 
 		/// </summary>
-		private System.EventHandler w = null;
+		private System.EventHandler clickEvent = null;
 		/// <summary>
 		/// Named ClickEvent rather than Click so it does not hide the Control.Click event inherited
 		/// through AxHost; the class's DefaultEvent attribute points at this name.
@@ -382,12 +381,12 @@ namespace AxAutomationToolKit
 			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
 			add
 			{
-				w += value;
+				clickEvent += value;
 			}
 			[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
 			remove
 			{
-				w -= value;
+				clickEvent -= value;
 			}
 		}
 	
@@ -406,7 +405,7 @@ namespace AxAutomationToolKit
 				// this succeeds, clicks on the control never reach ClickEvent.
 				cookie = new AxHost.ConnectionPointCookie(ocx, eventMulticaster, typeof(AutomationToolKit.__SPButton));
 			}
-			catch(Exception ex)
+			catch(Exception)
 			{
 			}
 		}
@@ -422,7 +421,7 @@ namespace AxAutomationToolKit
 				// back into the multicaster.
 				cookie.Disconnect();
 			}
-			catch(Exception ex)
+			catch(Exception)
 			{
 			}
 		}
@@ -439,7 +438,7 @@ namespace AxAutomationToolKit
 				// InvalidActiveXStateException.
 				ocx = (AutomationToolKit._SPButton)GetOcx();
 			}
-			catch(Exception ex)
+			catch(Exception)
 			{
 			}
 		}
@@ -452,8 +451,8 @@ namespace AxAutomationToolKit
 		{
 			// Checks for handlers first, because invoking a null delegate would throw
 			// NullReferenceException.
-			if (w != null)
-				w(sender, e);
+			if (clickEvent != null)
+				clickEvent(sender, e);
 		}
 	}
 }
