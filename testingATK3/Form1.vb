@@ -23,7 +23,7 @@ Public Class Form1
         AxTrendX1.PrintSamples(CStr(i), "", "", "", "", "")
         AxInstrument1.Value = CStr(i)
 
-        AxLCDPanel1.Value = PLC1.ReadData((1), (100))
+        AxLCDPanel1.Value = PLC1.ReadData(1, 100)
 
         AxGaugeX1.Value = CStr(i)
 
